@@ -326,7 +326,7 @@ Public Class SARComm
 
         ' Splitting on CR and LF separately turns each CRLF into an extra empty entry. Empty
         ' entries reach Send_Command, which writes nothing for them.
-        scriptstring = tbxScript.Text.Split(Environment.NewLine.ToCharArray())
+        scriptstring = tbxScript.Text.Split(ControlChars.NewLine.ToCharArray())
         n = scriptstring.Length
 
         ' killTimer stays True after a Stop until this line runs again. Until the next run, every

@@ -17,5 +17,5 @@ mono "$here/Ventilator/bin/Debug/net48/Ventilator.exe" "$line/ventilator" &
 vent_pid=$!
 echo "Type $line/COM1 into COM PORT."
 run=()
-[ -n "${DISPLAY:-}" ] || run=(xvfb-run -a -s "-screen 0 1400x720x24")
+[ -n "${DISPLAY:-}" ] || run=(xvfb-run -a -s "-screen 0 1700x800x24")
 LD_PRELOAD="$here/bin/modemlines.so" "${run[@]}" mono "$here/../src/bin/Debug/net48/SARCommVS.exe"

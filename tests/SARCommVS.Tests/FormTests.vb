@@ -1,0 +1,121 @@
+' The jobs of the main form that need no ventilator: start, settings and script files, clear, exit.
+Public Class FormTests
+
+    <Fact>
+    Public Sub StartOpensTheMainFormWithPortsAndReference()
+        OnProgram(Sub(form)
+                      Assert.Equal(My.Computer.Ports.SerialPortNames.ToArray(), form.comboPort.Items.Cast(Of String)().ToArray())
+                      Assert.Contains("WMnnnn", form.tbxCommands.Text)
+                      Assert.NotNull(form.PictureBox1.Image)
+                      form.Close()
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveSettingsWritesTheSevenValuesInFileOrder()
+        Dim file As String = TempFile(".vcfg")
+        OnForm(Sub(form)
+                   SetControls(form, 70, 500, 35, 130, 160, 110, 250)
+                   Using New DialogAnswerer(file)
+                       form.SaveSettingsToolStripMenuItem.PerformClick()
+                   End Using
+               End Sub)
+        Assert.Equal(String.Join(vbLf & vbCr, {"70", "500", "35", "130", "160", "110", "250"}), IO.File.ReadAllText(file))
+    End Sub
+
+    <Fact>
+    Public Sub LoadSettingsGivesBackWhatSaveSettingsWrote()
+        Dim file As String = TempFile(".vcfg")
+        OnForm(Sub(form)
+                   SetControls(form, 70, 500, 35, 130, 160, 110, 250)
+                   Using New DialogAnswerer(file)
+                       form.SaveSettingsToolStripMenuItem.PerformClick()
+                   End Using
+                   SetControls(form, 55, 300, 40, 120, 150, 100, 200)
+                   Using New DialogAnswerer(file)
+                       form.LoadSettingsToolStripMenuItem.PerformClick()
+                   End Using
+                   Assert.Equal({70D, 500D, 35D, 130D, 160D, 110D, 250D}, Controls(form))
+                   Assert.Equal("Configuration file:  " & Path.GetFileName(file), form.lblConfigFile.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LoadSettingsLeavesAControlUnchangedWhenItsValueIsOutOfRange()
+        Dim file As String = TempFile(".vcfg")
+        IO.File.WriteAllText(file, String.Join(vbLf & vbCr, {"70", "500", "95", "130", "160", "110", "250"}))
+        OnForm(Sub(form)
+                   Using New DialogAnswerer(file)
+                       form.LoadSettingsToolStripMenuItem.PerformClick()
+                   End Using
+                   Assert.Equal({70D, 500D, 40D, 130D, 160D, 110D, 250D}, Controls(form))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SaveScriptWritesTheScriptBox()
+        Dim file As String = TempFile(".vscr")
+        OnForm(Sub(form)
+                   form.tbxScript.Text = "RR070" & vbLf & "WM0100"
+                   Using New DialogAnswerer(file)
+                       form.SaveScriptToolStripMenuItem.PerformClick()
+                   End Using
+                   Assert.Equal(form.tbxScript.Text, IO.File.ReadAllText(file))
+                   Assert.Equal("Script file:  " & Path.GetFileName(file), form.lblScriptFile.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LoadScriptAppendsTheFileToTheScriptBox()
+        Dim file As String = TempFile(".vscr")
+        IO.File.WriteAllText(file, "RR070" & vbLf & "FL0500" & vbLf)
+        OnForm(Sub(form)
+                   form.tbxScript.Text = "IE35" & vbLf
+                   Using New DialogAnswerer(file)
+                       form.LoadScriptToolStripMenuItem.PerformClick()
+                   End Using
+                   Assert.Equal({"IE35", "RR070", "FL0500"}, form.tbxScript.Text.Split({vbCr(0), vbLf(0)}, StringSplitOptions.RemoveEmptyEntries))
+                   Assert.Equal("Script file:  " & Path.GetFileName(file), form.lblScriptFile.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ClearScriptEmptiesTheScriptBox()
+        OnForm(Sub(form)
+                   form.tbxScript.Text = "RR070" & vbLf & "FL0500"
+                   form.btnClearScript.PerformClick()
+                   Assert.Equal("", form.tbxScript.Text)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ExitClosesThePortAndTheProgram()
+        Using line As New SerialLine()
+            Dim closed As SARComm = Nothing
+            OnProgram(Sub(form)
+                          form.comboPort.Text = line.ProgramEnd
+                          form.btnWriteSettings.PerformClick()
+                          Assert.True(form.MSComm1.IsOpen)
+                          closed = form
+                          form.btnExit.PerformClick()
+                      End Sub)
+            Assert.False(closed.MSComm1.IsOpen)
+            Assert.True(closed.IsDisposed)
+        End Using
+    End Sub
+
+    Private Shared Sub SetControls(form As SARComm, rr As Decimal, fl As Decimal, ie As Decimal, pp As Decimal, ps As Decimal, sf As Decimal, sr As Decimal)
+        form.updnRR.Value = rr
+        form.updnFL.Value = fl
+        form.updnIE.Value = ie
+        form.updnPP.Value = pp
+        form.updnPS.Value = ps
+        form.updnSF.Value = sf
+        form.updnSR.Value = sr
+    End Sub
+
+    Private Shared Function Controls(form As SARComm) As Decimal()
+        Return {form.updnRR.Value, form.updnFL.Value, form.updnIE.Value, form.updnPP.Value, form.updnPS.Value, form.updnSF.Value, form.updnSR.Value}
+    End Function
+
+End Class

@@ -1,0 +1,205 @@
+Imports System.Collections.Concurrent
+Imports System.Diagnostics
+Imports System.Runtime.ExceptionServices
+Imports System.Text
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+' Runs the program's form on a thread of its own, as Windows Forms wants it, and waits on it.
+Friend Module Ui
+
+    ' Shows a new main form, runs body on its thread and closes the form.
+    Sub OnForm(body As Action(Of SARComm))
+        OnUiThread(Sub()
+                       Using form As New SARComm()
+                           form.Show()
+                           Application.DoEvents()
+                           body(form)
+                       End Using
+                   End Sub)
+    End Sub
+
+    ' Starts the program as its own start does (My.Application) and runs body on the main form once
+    ' it is shown; body ends the program.
+    Sub OnProgram(body As Action(Of SARComm))
+        OnUiThread(Sub()
+                       Dim failure As Exception = Nothing
+                       Dim poll As New System.Windows.Forms.Timer With {.Interval = 100}
+                       AddHandler poll.Tick, Sub()
+                                                 Dim form As SARComm = Application.OpenForms.OfType(Of SARComm)().FirstOrDefault()
+                                                 If form Is Nothing OrElse Not form.Visible Then Return
+                                                 poll.Stop()
+                                                 Try
+                                                     body(form)
+                                                 Catch ex As Exception
+                                                     failure = ex
+                                                     form.Close()
+                                                 End Try
+                                             End Sub
+                       poll.Start()
+                       Global.SAR_CommVS.My.MyApplication.Main(New String() {})
+                       poll.Dispose()
+                       If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
+                   End Sub)
+    End Sub
+
+    ' Mono's Windows Forms posts the BackgroundWorker's completion to the first thread that made a
+    ' control, so every form of the tests lives on one thread.
+    Private ReadOnly work As New BlockingCollection(Of Action)
+    Private ReadOnly uiThread As Thread = StartUiThread()
+
+    Private Function StartUiThread() As Thread
+        Dim thread As New Thread(Sub()
+                                     For Each action As Action In work.GetConsumingEnumerable()
+                                         action()
+                                     Next
+                                 End Sub) With {.IsBackground = True}
+        thread.SetApartmentState(ApartmentState.STA)
+        thread.Start()
+        Return thread
+    End Function
+
+    Private Sub OnUiThread(body As Action)
+        Dim failure As Exception = Nothing
+        Dim done As New ManualResetEventSlim()
+        work.Add(Sub()
+                     Try
+                         body()
+                     Catch ex As Exception
+                         failure = ex
+                     Finally
+                         done.Set()
+                     End Try
+                 End Sub)
+        Assert.True(done.Wait(60000), "The form's thread did not end its work.")
+        If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
+    End Sub
+
+    ' Pumps the form's messages until condition holds.
+    Sub PumpUntil(condition As Func(Of Boolean), Optional timeoutMs As Integer = 15000)
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+        While Not condition()
+            If watch.ElapsedMilliseconds > timeoutMs Then Throw New TimeoutException("Condition not met in time.")
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+    End Sub
+
+    ' Runs the script in the script box as RUN SCRIPT does and waits for the run to end.
+    Sub RunScript(form As SARComm, ParamArray lines As String())
+        form.tbxScript.Text = String.Join(vbLf, lines)
+        form.btnRunScript.PerformClick()
+        PumpUntil(Function() Not form.BackgroundWorker2.IsBusy AndAlso form.btnRunScript.Enabled)
+    End Sub
+
+    Function TempFile(extension As String) As String
+        Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & extension)
+    End Function
+
+End Module
+
+' Answers the file dialogs and message boxes that the form opens, as a user would: types the file
+' name into a file dialog and clicks its Save or Open button, and clicks OK on a message box.
+Friend Class DialogAnswerer
+    Implements IDisposable
+
+    Private ReadOnly poll As New System.Windows.Forms.Timer With {.Interval = 100}
+    Private ReadOnly answered As New List(Of Form)
+
+    Sub New(fileName As String)
+        AddHandler poll.Tick, Sub() Answer(fileName)
+        poll.Start()
+    End Sub
+
+    ReadOnly Property Count As Integer
+        Get
+            Return answered.Count
+        End Get
+    End Property
+
+    Private Sub Answer(fileName As String)
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
+            If TypeOf dialog Is SARComm OrElse answered.Contains(dialog) OrElse Not dialog.Visible Then Continue For
+            Dim controls As IEnumerable(Of Control) = dialog.Controls.Cast(Of Control)()
+            Dim nameBox As ComboBox = controls.OfType(Of ComboBox)().FirstOrDefault(
+                Function(box) box.GetType() Is GetType(ComboBox) AndAlso box.DropDownStyle = ComboBoxStyle.DropDown)
+            If nameBox IsNot Nothing Then nameBox.Text = fileName
+            Dim button As Button = controls.OfType(Of Button)().First(Function(b) {"Save", "Open", "OK"}.Contains(b.Text))
+            answered.Add(dialog)
+            dialog.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick))
+        Next
+    End Sub
+
+    Sub Dispose() Implements IDisposable.Dispose
+        poll.Dispose()
+    End Sub
+
+End Class
+
+' The serial cable and the ventilator's end of it: a pty pair made by socat. The test reads what
+' the program sends and, when Reply is set, answers each GS with it.
+Friend Class SerialLine
+    Implements IDisposable
+
+    Private ReadOnly folder As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+    Private ReadOnly socat As Process
+    Private ReadOnly farEnd As FileStream
+    Private ReadOnly received As New StringBuilder()
+    Public Property Reply As String
+
+    Sub New()
+        Directory.CreateDirectory(folder)
+        socat = Process.Start(New ProcessStartInfo("socat",
+            $"pty,raw,echo=0,link={ProgramEnd} pty,raw,echo=0,link={folder}/ventilator") With {.UseShellExecute = False})
+        Dim watch As Stopwatch = Stopwatch.StartNew()
+        While Not (File.Exists(ProgramEnd) AndAlso File.Exists(folder & "/ventilator")) AndAlso watch.ElapsedMilliseconds < 5000
+            Thread.Sleep(20)
+        End While
+        farEnd = New FileStream(folder & "/ventilator", FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
+        Dim reader As New Thread(AddressOf Listen) With {.IsBackground = True}
+        reader.Start()
+    End Sub
+
+    ReadOnly Property ProgramEnd As String
+        Get
+            Return folder & "/program"
+        End Get
+    End Property
+
+    ReadOnly Property Text As String
+        Get
+            SyncLock received
+                Return received.ToString()
+            End SyncLock
+        End Get
+    End Property
+
+    Private Sub Listen()
+        Try
+            Do
+                Dim b As Integer = farEnd.ReadByte()
+                If b < 0 Then Exit Do
+                Dim soFar As String
+                SyncLock received
+                    received.Append(ChrW(b))
+                    soFar = received.ToString()
+                End SyncLock
+                If Reply IsNot Nothing AndAlso soFar.EndsWith("GS") Then
+                    Dim bytes As Byte() = Encoding.ASCII.GetBytes(Reply)
+                    farEnd.Write(bytes, 0, bytes.Length)
+                    farEnd.Flush()
+                End If
+            Loop
+        Catch ex As IOException
+            ' The line was closed.
+        End Try
+    End Sub
+
+    Sub Dispose() Implements IDisposable.Dispose
+        If Not socat.HasExited Then socat.Kill()
+        socat.WaitForExit()
+        farEnd.Dispose()
+        Directory.Delete(folder, True)
+    End Sub
+
+End Class
