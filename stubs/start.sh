@@ -9,10 +9,11 @@ here=$(cd "$(dirname "$0")" && pwd)
 line=/tmp/sarcomm
 bash "$here/build.sh"
 mkdir -p "$line"
-socat pty,raw,echo=0,link="$line/COM1" pty,raw,echo=0,link="$line/ventilator" &
+socat -d -d pty,raw,echo=0,link="$line/COM1" pty,raw,echo=0,link="$line/ventilator" 2> "$line/socat.log" &
 socat_pid=$!
-trap 'kill $vent_pid $socat_pid 2>/dev/null' EXIT
-while [ ! -e "$line/ventilator" ]; do sleep 0.1; done
+trap 'kill ${vent_pid:-} $socat_pid 2>/dev/null' EXIT
+# Both ends are raw only once socat says that it is ready.
+until grep -q "starting data transfer loop" "$line/socat.log"; do sleep 0.1; done
 mono "$here/Ventilator/bin/Debug/net48/Ventilator.exe" "$line/ventilator" &
 vent_pid=$!
 echo "Type $line/COM1 into COM PORT."

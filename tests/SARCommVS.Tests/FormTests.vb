@@ -16,9 +16,7 @@ Public Class FormTests
         Dim file As String = TempFile(".vcfg")
         OnForm(Sub(form)
                    SetControls(form, 70, 500, 35, 130, 160, 110, 250)
-                   Using New DialogAnswerer(file)
-                       form.SaveSettingsToolStripMenuItem.PerformClick()
-                   End Using
+                   ChooseFile(form.SaveSettingsToolStripMenuItem, file)
                End Sub)
         Assert.Equal(String.Join(vbLf & vbCr, {"70", "500", "35", "130", "160", "110", "250"}), IO.File.ReadAllText(file))
     End Sub
@@ -28,14 +26,10 @@ Public Class FormTests
         Dim file As String = TempFile(".vcfg")
         OnForm(Sub(form)
                    SetControls(form, 70, 500, 35, 130, 160, 110, 250)
-                   Using New DialogAnswerer(file)
-                       form.SaveSettingsToolStripMenuItem.PerformClick()
-                   End Using
+                   ChooseFile(form.SaveSettingsToolStripMenuItem, file)
                    SetControls(form, 55, 300, 40, 120, 150, 100, 200)
-                   Using New DialogAnswerer(file)
-                       form.LoadSettingsToolStripMenuItem.PerformClick()
-                   End Using
-                   Assert.Equal({70D, 500D, 35D, 130D, 160D, 110D, 250D}, Controls(form))
+                   ChooseFile(form.LoadSettingsToolStripMenuItem, file)
+                   Assert.Equal({70D, 500D, 35D, 130D, 160D, 110D, 250D}, Settings(form))
                    Assert.Equal("Configuration file:  " & Path.GetFileName(file), form.lblConfigFile.Text)
                End Sub)
     End Sub
@@ -45,10 +39,8 @@ Public Class FormTests
         Dim file As String = TempFile(".vcfg")
         IO.File.WriteAllText(file, String.Join(vbLf & vbCr, {"70", "500", "95", "130", "160", "110", "250"}))
         OnForm(Sub(form)
-                   Using New DialogAnswerer(file)
-                       form.LoadSettingsToolStripMenuItem.PerformClick()
-                   End Using
-                   Assert.Equal({70D, 500D, 40D, 130D, 160D, 110D, 250D}, Controls(form))
+                   ChooseFile(form.LoadSettingsToolStripMenuItem, file)
+                   Assert.Equal({70D, 500D, 40D, 130D, 160D, 110D, 250D}, Settings(form))
                End Sub)
     End Sub
 
@@ -57,9 +49,7 @@ Public Class FormTests
         Dim file As String = TempFile(".vscr")
         OnForm(Sub(form)
                    form.tbxScript.Text = "RR070" & vbLf & "WM0100"
-                   Using New DialogAnswerer(file)
-                       form.SaveScriptToolStripMenuItem.PerformClick()
-                   End Using
+                   ChooseFile(form.SaveScriptToolStripMenuItem, file)
                    Assert.Equal(form.tbxScript.Text, IO.File.ReadAllText(file))
                    Assert.Equal("Script file:  " & Path.GetFileName(file), form.lblScriptFile.Text)
                End Sub)
@@ -71,9 +61,7 @@ Public Class FormTests
         IO.File.WriteAllText(file, "RR070" & vbLf & "FL0500" & vbLf)
         OnForm(Sub(form)
                    form.tbxScript.Text = "IE35" & vbLf
-                   Using New DialogAnswerer(file)
-                       form.LoadScriptToolStripMenuItem.PerformClick()
-                   End Using
+                   ChooseFile(form.LoadScriptToolStripMenuItem, file)
                    Assert.Equal({"IE35", "RR070", "FL0500"}, form.tbxScript.Text.Split({vbCr(0), vbLf(0)}, StringSplitOptions.RemoveEmptyEntries))
                    Assert.Equal("Script file:  " & Path.GetFileName(file), form.lblScriptFile.Text)
                End Sub)
@@ -113,9 +101,5 @@ Public Class FormTests
         form.updnSF.Value = sf
         form.updnSR.Value = sr
     End Sub
-
-    Private Shared Function Controls(form As SARComm) As Decimal()
-        Return {form.updnRR.Value, form.updnFL.Value, form.updnIE.Value, form.updnPP.Value, form.updnPS.Value, form.updnSF.Value, form.updnSR.Value}
-    End Function
 
 End Class

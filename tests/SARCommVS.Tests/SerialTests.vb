@@ -33,8 +33,7 @@ Public Class SerialTests
         line.Reply = "070,0500,130,160,35,110,250"
         OnConnectedForm(Sub(form)
                             form.btnReadSettings.PerformClick()
-                            Assert.Equal({70D, 500D, 130D, 160D, 35D, 110D, 250D},
-                                         {form.updnRR.Value, form.updnFL.Value, form.updnPP.Value, form.updnPS.Value, form.updnIE.Value, form.updnSF.Value, form.updnSR.Value})
+                            Assert.Equal({70D, 500D, 35D, 130D, 160D, 110D, 250D}, Settings(form))
                         End Sub)
         Assert.Equal("GS", line.Text)
     End Sub
@@ -44,8 +43,7 @@ Public Class SerialTests
         line.Reply = "070,0500,130"
         OnConnectedForm(Sub(form)
                             form.btnReadSettings.PerformClick()
-                            Assert.Equal({55D, 300D, 120D, 150D, 40D, 100D, 200D},
-                                         {form.updnRR.Value, form.updnFL.Value, form.updnPP.Value, form.updnPS.Value, form.updnIE.Value, form.updnSF.Value, form.updnSR.Value})
+                            Assert.Equal({55D, 300D, 40D, 120D, 150D, 100D, 200D}, Settings(form))
                         End Sub)
     End Sub
 

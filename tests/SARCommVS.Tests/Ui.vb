@@ -5,7 +5,7 @@ Imports System.Text
 
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' Runs the program's form on a thread of its own, as Windows Forms wants it, and waits on it.
+' Runs the program's forms on one thread of their own, as Windows Forms wants it, and waits on it.
 Friend Module Ui
 
     ' Shows a new main form, runs body on its thread and closes the form.
@@ -92,6 +92,18 @@ Friend Module Ui
         PumpUntil(Function() Not form.BackgroundWorker2.IsBusy AndAlso form.btnRunScript.Enabled)
     End Sub
 
+    ' Clicks a menu item whose dialog is answered with file.
+    Sub ChooseFile(item As ToolStripMenuItem, file As String)
+        Using New DialogAnswerer(file)
+            item.PerformClick()
+        End Using
+    End Sub
+
+    ' The seven settings in the order of a settings file: RR, FL, IE, PP, PS, SF, SR.
+    Function Settings(form As SARComm) As Decimal()
+        Return {form.updnRR.Value, form.updnFL.Value, form.updnIE.Value, form.updnPP.Value, form.updnPS.Value, form.updnSF.Value, form.updnSR.Value}
+    End Function
+
     Function TempFile(extension As String) As String
         Return Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & extension)
     End Function
@@ -150,11 +162,13 @@ Friend Class SerialLine
     Sub New()
         Directory.CreateDirectory(folder)
         socat = Process.Start(New ProcessStartInfo("socat",
-            $"pty,raw,echo=0,link={ProgramEnd} pty,raw,echo=0,link={folder}/ventilator") With {.UseShellExecute = False})
-        Dim watch As Stopwatch = Stopwatch.StartNew()
-        While Not (File.Exists(ProgramEnd) AndAlso File.Exists(folder & "/ventilator")) AndAlso watch.ElapsedMilliseconds < 5000
-            Thread.Sleep(20)
-        End While
+            $"-d -d pty,raw,echo=0,link={ProgramEnd} pty,raw,echo=0,link={folder}/ventilator") With {
+            .UseShellExecute = False, .RedirectStandardError = True})
+        ' Both ends are raw only once socat says that it is ready.
+        Dim log As String
+        Do
+            log = socat.StandardError.ReadLine()
+        Loop Until log Is Nothing OrElse log.Contains("starting data transfer loop")
         farEnd = New FileStream(folder & "/ventilator", FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
         Dim reader As New Thread(AddressOf Listen) With {.IsBackground = True}
         reader.Start()
