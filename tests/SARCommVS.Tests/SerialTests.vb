@@ -78,7 +78,8 @@ Public Class SerialTests
                             form.chbxAddRC.Checked = False
                             form.chbxAddLC.Checked = False
                             RunScript(form, "RR070")
-                            PumpUntil(Function() line.Text = "RR070")
+                            PumpUntil(Function() line.Text.Contains("RR070"))
+                            Thread.Sleep(200) ' time for anything sent after it to arrive
                         End Sub)
         Assert.Equal("RR070", line.Text)
     End Sub
@@ -88,6 +89,7 @@ Public Class SerialTests
         OnConnectedForm(Sub(form)
                             RunScript(form, "RR070", "END", "FL0500", "RN002")
                             PumpUntil(Function() line.Text.Contains("RR070"))
+                            Thread.Sleep(200) ' time for anything sent after it to arrive
                         End Sub)
         Assert.Equal("RC" & vbCr & "RR070", line.Text)
     End Sub
