@@ -75,20 +75,30 @@ Friend Module Ui
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
-    ' Pumps the form's messages until condition holds.
+    ' Pumps the form's messages until condition holds. A script run changes the form's controls from
+    ' its worker thread, which Mono's controls don't guard against this thread painting them at the
+    ' same time, so the pumps are kept few.
     Sub PumpUntil(condition As Func(Of Boolean), Optional timeoutMs As Integer = 15000)
         Dim watch As Stopwatch = Stopwatch.StartNew()
         While Not condition()
             If watch.ElapsedMilliseconds > timeoutMs Then Throw New TimeoutException("Condition not met in time.")
             Application.DoEvents()
-            Thread.Sleep(10)
+            Thread.Sleep(100)
         End While
     End Sub
 
-    ' Runs the script in the script box as RUN SCRIPT does and waits for the run to end.
-    Sub RunScript(form As SARComm, ParamArray lines As String())
+    ' Puts lines into the script box and clicks RUN SCRIPT. Mono drops a Windows Forms timer that is
+    ' started on a thread with no message queue yet, and the run's worker thread gets one when it
+    ' paints the Current command box itself; so this thread leaves that paint to the worker.
+    Sub StartScript(form As SARComm, lines As String())
         form.tbxScript.Text = String.Join(vbLf, lines)
         form.btnRunScript.PerformClick()
+        Thread.Sleep(500)
+    End Sub
+
+    ' Runs the script as RUN SCRIPT does and waits for the run to end.
+    Sub RunScript(form As SARComm, ParamArray lines As String())
+        StartScript(form, lines)
         PumpUntil(Function() Not form.BackgroundWorker2.IsBusy AndAlso form.btnRunScript.Enabled)
     End Sub
 
