@@ -75,31 +75,37 @@ Friend Module Ui
         If failure IsNot Nothing Then ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
-    ' Pumps the form's messages until condition holds. A script run changes the form's controls from
-    ' its worker thread, which Mono's controls don't guard against this thread painting them at the
-    ' same time, so the pumps are kept few.
+    ' Pumps the form's messages until condition holds.
     Sub PumpUntil(condition As Func(Of Boolean), Optional timeoutMs As Integer = 15000)
         Dim watch As Stopwatch = Stopwatch.StartNew()
         While Not condition()
             If watch.ElapsedMilliseconds > timeoutMs Then Throw New TimeoutException("Condition not met in time.")
             Application.DoEvents()
-            Thread.Sleep(100)
+            Thread.Sleep(10)
         End While
     End Sub
 
-    ' Puts lines into the script box and clicks RUN SCRIPT. Mono drops a Windows Forms timer that is
-    ' started on a thread with no message queue yet, and the run's worker thread gets one when it
-    ' paints the Current command box itself; so this thread leaves that paint to the worker.
-    Sub StartScript(form As SARComm, lines As String())
+    ' Puts lines into the script box and clicks RUN SCRIPT; the event is set when the run's work ends.
+    Function StartScript(form As SARComm, lines As String()) As ManualResetEventSlim
+        Dim ended As New ManualResetEventSlim()
+        AddHandler form.BackgroundWorker2.DoWork, Sub() ended.Set()
         form.tbxScript.Text = String.Join(vbLf, lines)
         form.btnRunScript.PerformClick()
-        Thread.Sleep(500)
+        Return ended
+    End Function
+
+    ' Waits for the run's work to end, then lets the run complete. While the worker thread changes and
+    ' paints the form's controls, this thread leaves them alone: Mono's controls are not safe to paint
+    ' from two threads at once, and Mono drops a timer started on a thread that has no message queue,
+    ' which the worker gets when it paints the Current command box itself.
+    Sub WaitForRun(form As SARComm, ended As ManualResetEventSlim)
+        Assert.True(ended.Wait(15000), "The run did not end.")
+        PumpUntil(Function() Not form.BackgroundWorker2.IsBusy AndAlso form.btnRunScript.Enabled)
     End Sub
 
     ' Runs the script as RUN SCRIPT does and waits for the run to end.
     Sub RunScript(form As SARComm, ParamArray lines As String())
-        StartScript(form, lines)
-        PumpUntil(Function() Not form.BackgroundWorker2.IsBusy AndAlso form.btnRunScript.Enabled)
+        WaitForRun(form, StartScript(form, lines))
     End Sub
 
     ' Clicks a menu item whose dialog is answered with file.
@@ -121,35 +127,41 @@ Friend Module Ui
 End Module
 
 ' Answers the file dialogs and message boxes that the form opens, as a user would: types the file
-' name into a file dialog and clicks its Save or Open button, and clicks OK on a message box.
+' name into a file dialog and clicks its Save or Open button, and clicks OK on a message box. It
+' looks from a timer thread and acts on each dialog's own thread, whichever thread shows it.
 Friend Class DialogAnswerer
     Implements IDisposable
 
-    Private ReadOnly poll As New System.Windows.Forms.Timer With {.Interval = 100}
+    Private ReadOnly poll As System.Threading.Timer
     Private ReadOnly answered As New List(Of Form)
 
     Sub New(fileName As String)
-        AddHandler poll.Tick, Sub() Answer(fileName)
-        poll.Start()
+        poll = New System.Threading.Timer(Sub(state) Answer(fileName), Nothing, 100, 100)
     End Sub
 
     ReadOnly Property Count As Integer
         Get
-            Return answered.Count
+            SyncLock answered
+                Return answered.Count
+            End SyncLock
         End Get
     End Property
 
     Private Sub Answer(fileName As String)
-        For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If TypeOf dialog Is SARComm OrElse answered.Contains(dialog) OrElse Not dialog.Visible Then Continue For
-            Dim controls As IEnumerable(Of Control) = dialog.Controls.Cast(Of Control)()
-            Dim nameBox As ComboBox = controls.OfType(Of ComboBox)().FirstOrDefault(
-                Function(box) box.GetType() Is GetType(ComboBox) AndAlso box.DropDownStyle = ComboBoxStyle.DropDown)
-            If nameBox IsNot Nothing Then nameBox.Text = fileName
-            Dim button As Button = controls.OfType(Of Button)().First(Function(b) {"Save", "Open", "OK"}.Contains(b.Text))
-            answered.Add(dialog)
-            dialog.BeginInvoke(New MethodInvoker(AddressOf button.PerformClick))
-        Next
+        SyncLock answered
+            For Each dialog As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                If TypeOf dialog Is SARComm OrElse answered.Contains(dialog) OrElse Not dialog.Visible Then Continue For
+                Dim controls As IEnumerable(Of Control) = dialog.Controls.Cast(Of Control)()
+                Dim nameBox As ComboBox = controls.OfType(Of ComboBox)().FirstOrDefault(
+                    Function(box) box.GetType() Is GetType(ComboBox) AndAlso box.DropDownStyle = ComboBoxStyle.DropDown)
+                Dim button As Button = controls.OfType(Of Button)().First(Function(b) {"Save", "Open", "OK"}.Contains(b.Text))
+                answered.Add(dialog)
+                dialog.BeginInvoke(New MethodInvoker(Sub()
+                                                         If nameBox IsNot Nothing Then nameBox.Text = fileName
+                                                         button.PerformClick()
+                                                     End Sub))
+            Next
+        End SyncLock
     End Sub
 
     Sub Dispose() Implements IDisposable.Dispose
