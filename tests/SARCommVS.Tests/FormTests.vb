@@ -92,14 +92,4 @@ Public Class FormTests
         End Using
     End Sub
 
-    Private Shared Sub SetControls(form As SARComm, rr As Decimal, fl As Decimal, ie As Decimal, pp As Decimal, ps As Decimal, sf As Decimal, sr As Decimal)
-        form.updnRR.Value = rr
-        form.updnFL.Value = fl
-        form.updnIE.Value = ie
-        form.updnPP.Value = pp
-        form.updnPS.Value = ps
-        form.updnSF.Value = sf
-        form.updnSR.Value = sr
-    End Sub
-
 End Class

@@ -15,13 +15,7 @@ Public Class SerialTests
     <Fact>
     Public Sub WriteSettingsSendsTheFrameOfTheControls()
         OnConnectedForm(Sub(form)
-                            form.updnRR.Value = 70
-                            form.updnFL.Value = 500
-                            form.updnPP.Value = 130
-                            form.updnPS.Value = 160
-                            form.updnIE.Value = 35
-                            form.updnSF.Value = 110
-                            form.updnSR.Value = 250
+                            SetControls(form, 70, 500, 35, 130, 160, 110, 250)
                             form.btnWriteSettings.PerformClick()
                             PumpUntil(Function() line.Text.Length >= 29)
                         End Sub)

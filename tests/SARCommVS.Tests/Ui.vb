@@ -115,6 +115,17 @@ Friend Module Ui
         End Using
     End Sub
 
+    ' Sets the seven controls, in the order of a settings file.
+    Sub SetControls(form As SARComm, rr As Decimal, fl As Decimal, ie As Decimal, pp As Decimal, ps As Decimal, sf As Decimal, sr As Decimal)
+        form.updnRR.Value = rr
+        form.updnFL.Value = fl
+        form.updnIE.Value = ie
+        form.updnPP.Value = pp
+        form.updnPS.Value = ps
+        form.updnSF.Value = sf
+        form.updnSR.Value = sr
+    End Sub
+
     ' The seven settings in the order of a settings file: RR, FL, IE, PP, PS, SF, SR.
     Function Settings(form As SARComm) As Decimal()
         Return {form.updnRR.Value, form.updnFL.Value, form.updnIE.Value, form.updnPP.Value, form.updnPS.Value, form.updnSF.Value, form.updnSR.Value}
