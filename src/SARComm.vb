@@ -285,9 +285,10 @@ Public Class SARComm
 
     Private Sub BackgroundWorker2_RunWorkerCompleted(sender As Object, e As RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
         ' Runs whenever DoWork ends, whether by finishing, END, Stop, a syntax error or an
-        ' exception, and restores the buttons.
+        ' exception, restores the buttons and lets the waits work again after a Stop.
         btnRunScript.Enabled = True
         btnStopScript.Enabled = False
+        killTimer = False
     End Sub
 
     Private Sub chbxAddRC_CheckedChanged(sender As Object, e As EventArgs) Handles chbxAddRC.CheckedChanged
@@ -329,9 +330,7 @@ Public Class SARComm
         scriptstring = tbxScript.Text.Split(ControlChars.NewLine.ToCharArray())
         n = scriptstring.Length
 
-        ' killTimer stays True after a Stop until this line runs again. Until the next run, every
-        ' delay and S_delay call returns at once, including the led flashes in the settings
-        ' buttons.
+        ' A Stop sets killTimer so that the current wait ends at once; RunWorkerCompleted clears it.
         killTimer = False
         ' Default to one iteration in case loop isn't defined.
         loops = 1

@@ -67,6 +67,20 @@ Public Class SerialTests
     End Sub
 
     <Fact>
+    Public Sub ReadSettingsWaitsForTheReplyAfterAStoppedRun()
+        line.Reply = "081,0300,120,150,40,100,200"
+        OnConnectedForm(Sub(form)
+                            Dim ended As ManualResetEventSlim = StartScript(form, {"RR081", "WS0010"})
+                            Assert.True(SpinWait.SpinUntil(Function() line.Text.Contains("RR081"), 15000))
+                            form.btnStopScript.PerformClick()
+                            WaitForRun(form, ended)
+                            form.updnRR.Value = 99
+                            form.btnReadSettings.PerformClick()
+                            Assert.Equal({81D, 300D, 40D, 120D, 150D, 100D, 200D}, Settings(form))
+                        End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RunScriptSendsNoRCOrLCWhenTheirBoxesAreClear()
         OnConnectedForm(Sub(form)
                             form.chbxAddRC.Checked = False

@@ -232,6 +232,7 @@ Friend Class SerialLine
                     soFar = received.ToString()
                 End SyncLock
                 If Reply IsNot Nothing AndAlso soFar.EndsWith("GS") Then
+                    Thread.Sleep(10) ' a ventilator takes a moment to answer
                     Dim bytes As Byte() = Encoding.ASCII.GetBytes(Reply)
                     farEnd.Write(bytes, 0, bytes.Length)
                     farEnd.Flush()
