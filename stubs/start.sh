@@ -9,6 +9,7 @@ here=$(cd "$(dirname "$0")" && pwd)
 line=/tmp/sarcomm
 bash "$here/build.sh"
 mkdir -p "$line"
+: > "$line/socat.log"
 socat -d -d pty,raw,echo=0,link="$line/COM1" pty,raw,echo=0,link="$line/ventilator" 2> "$line/socat.log" &
 socat_pid=$!
 trap 'kill ${vent_pid:-} $socat_pid 2>/dev/null' EXIT
@@ -18,5 +19,5 @@ mono "$here/Ventilator/bin/Debug/net48/Ventilator.exe" "$line/ventilator" &
 vent_pid=$!
 echo "Type $line/COM1 into COM PORT."
 run=()
-[ -n "${DISPLAY:-}" ] || run=(xvfb-run -a -s "-screen 0 1700x800x24")
+[ -n "${DISPLAY:-}" ] || run=(xvfb-run -a -s "-screen 0 1700x800x24 -noreset")
 LD_PRELOAD="$here/bin/modemlines.so" "${run[@]}" mono "$here/../src/bin/Debug/net48/SARCommVS.exe"
