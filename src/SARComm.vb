@@ -123,7 +123,7 @@ Public Class SARComm
         delay(50)
 
 
-        ' Only what arrived within the 50 ms wait is read here.
+        ' Only what arrived within the 50 ms wait is read here; if nothing did, GS goes once more.
         comBuffer = MSComm1.ReadExisting
         length = comBuffer.Length
         Console.Write(length)
@@ -133,6 +133,8 @@ Public Class SARComm
         If length < 1 Then
             MSComm1.Write("GS")
             delay(50)
+            comBuffer = MSComm1.ReadExisting
+            length = comBuffer.Length
         End If
 
         ' Recording the appropriate values, if there are enough characters...
@@ -217,6 +219,10 @@ Public Class SARComm
         ' The file order is RR, FL, IE, PP, PS, SF, SR, which differs from the serial order.
         ' LoadSettings reads in this same order, so change both together.
         fp = New StreamWriter(sFile.FileName)
+        If Err.Number <> 0 Then
+            MessageBox.Show(Err.Description)
+            Exit Sub
+        End If
         fp.Write(updnRR.Value & ControlChars.Lf & ControlChars.Cr)
         fp.Write(updnFL.Value & ControlChars.Lf & ControlChars.Cr)
         fp.Write(updnIE.Value & ControlChars.Lf & ControlChars.Cr)
@@ -254,6 +260,11 @@ Public Class SARComm
             Input(1, SighFreq)
             Input(1, SighPct)
             FileClose(1)
+            ' A file that cannot be opened or read loads nothing.
+            If Err.Number <> 0 Then
+                MessageBox.Show(Err.Description)
+                Exit Sub
+            End If
             ' Under On Error Resume Next, an out-of-range value leaves that control unchanged and
             ' the remaining values still load.
             updnRR.Value = Rate
@@ -288,6 +299,8 @@ Public Class SARComm
         ' exception, restores the buttons and lets the waits work again after a Stop.
         btnRunScript.Enabled = True
         btnStopScript.Enabled = False
+        btnReadSettings.Enabled = True
+        btnWriteSettings.Enabled = True
         killTimer = False
     End Sub
 
@@ -467,7 +480,8 @@ Public Class SARComm
                         sdelay = Val(Mid(step1, 3, 4))
                         S_delay(sdelay)
                     Else
-                        If step1 IsNot Nothing Then
+                        ' Two-character lines went out above.
+                        If step1 IsNot Nothing And length <> 2 Then
                             Send_Command(step1)
                             delay(10)   ' This could probably be removed to improve efficiency. Commands are sent slowly as is.
                         End If
@@ -501,10 +515,13 @@ Public Class SARComm
         ' Commence Background Polling
         If Not BackgroundWorker2.IsBusy Then
             ' The IsBusy check stops a second click from starting a second run while one is
-            ' active.
+            ' active. Read and Write settings share the port and the timers with the run, so
+            ' they wait for its end.
             BackgroundWorker2.RunWorkerAsync()
             btnRunScript.Enabled = False
             btnStopScript.Enabled = True
+            btnReadSettings.Enabled = False
+            btnWriteSettings.Enabled = False
         End If
     End Sub
 
@@ -563,6 +580,10 @@ Public Class SARComm
             Exit Sub
         End If
         fp = New StreamWriter(sFile.FileName)
+        If Err.Number <> 0 Then
+            MessageBox.Show(Err.Description)
+            Exit Sub
+        End If
         fp.Write(tbxScript.Text)
         fp.Close()
 
@@ -606,8 +627,11 @@ Public Class SARComm
     ' Subroutine to cause the computer to wait for milliseconds
 
     Public Sub delay(ByVal msdelay As Long)
-        ' msdelay must be at least 1, because a Windows Forms Timer throws
+        ' A wait under 1 ms returns at once, because a Windows Forms Timer throws
         ' ArgumentOutOfRangeException for a zero Interval. A WM line with no digits passes 0 here.
+        If msdelay < 1 Then
+            Exit Sub
+        End If
         msTimer.Interval = msdelay
         msTimer.Start()
         Me.end_milliseconds = False
@@ -630,8 +654,10 @@ Public Class SARComm
     End Sub
 
     Private Sub S_delay(ByVal sdelay As Integer)
-        ' Loop to make computer wait for so many seconds.
-
+        ' Loop to make computer wait for so many seconds. WS with no digits or 0 does not wait.
+        If sdelay < 1 Then
+            Exit Sub
+        End If
         secTimer.Interval = sdelay * 1000
         secTimer.Start()
         end_seconds = False

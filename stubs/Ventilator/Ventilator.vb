@@ -2,7 +2,8 @@
 ' serial line (the path given as its argument), holds the seven settings, takes IS frames and
 ' setting lines into them, answers GS with them and prints each command that it receives.
 ' Commands come with no separators, so each two-letter code is followed by the fixed number of
-' characters that it takes.
+' characters that it takes. The Cr that the program sends after RC and LC is skipped, so RC and LC
+' typed as script lines, which go out without it, read the same.
 Imports System.IO
 Imports System.Text
 
@@ -12,9 +13,9 @@ Module Ventilator
     Private ReadOnly Order As String() = {"RR", "FL", "PP", "PS", "IE", "SF", "SR"}
     Private ReadOnly Settings As New Dictionary(Of String, String) From {
         {"RR", "055"}, {"FL", "0300"}, {"PP", "120"}, {"PS", "150"}, {"IE", "40"}, {"SF", "100"}, {"SR", "200"}}
-    ' Characters after each code: the setting's digits, the 27-character IS frame, the Cr after RC and LC.
+    ' Characters after each code: the setting's digits and the 27-character IS frame.
     Private ReadOnly Widths As New Dictionary(Of String, Integer) From {
-        {"RR", 3}, {"FL", 4}, {"PP", 3}, {"PS", 3}, {"IE", 2}, {"SF", 3}, {"SR", 3}, {"IS", 27}, {"RC", 1}, {"LC", 1}}
+        {"RR", 3}, {"FL", 4}, {"PP", 3}, {"PS", 3}, {"IE", 2}, {"SF", 3}, {"SR", 3}, {"IS", 27}}
 
     Sub Main(args As String())
         Using port As New FileStream(args(0), FileMode.Open, FileAccess.ReadWrite, FileShare.ReadWrite, 1)
@@ -40,18 +41,18 @@ Module Ventilator
                 ElseIf Settings.ContainsKey(key) Then
                     Settings(key) = rest
                 End If
-                Console.WriteLine(code & rest.TrimEnd(ControlChars.Cr))
+                Console.WriteLine(code & rest)
             Loop
         End Using
     End Sub
 
-    ' Waits for count characters from the line.
+    ' Waits for count characters from the line, Cr aside.
     Private Function ReadChars(port As Stream, count As Integer) As String
         Dim text As New StringBuilder()
         While text.Length < count
             Dim b As Integer = port.ReadByte()
             If b < 0 Then Throw New EndOfStreamException("The serial line was closed.")
-            text.Append(ChrW(b))
+            If b <> 13 Then text.Append(ChrW(b))
         End While
         Return text.ToString()
     End Function

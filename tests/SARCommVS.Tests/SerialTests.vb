@@ -72,12 +72,16 @@ Public Class SerialTests
         OnConnectedForm(Sub(form)
                             Dim ended As ManualResetEventSlim = StartScript(form, {"RR081", "WS0010"})
                             Assert.True(SpinWait.SpinUntil(Function() line.Text.Contains("RR081"), 15000))
+                            ' The settings buttons wait for the run's end.
+                            form.btnReadSettings.PerformClick()
+                            form.btnWriteSettings.PerformClick()
                             form.btnStopScript.PerformClick()
                             WaitForRun(form, ended)
                             form.updnRR.Value = 99
                             form.btnReadSettings.PerformClick()
                             Assert.Equal({81D, 300D, 40D, 120D, 150D, 100D, 200D}, Settings(form))
                         End Sub)
+        Assert.Equal("RC" & vbCr & "RR081LC" & vbCr & "GS", line.Text)
     End Sub
 
     <Fact>
@@ -85,11 +89,11 @@ Public Class SerialTests
         OnConnectedForm(Sub(form)
                             form.chbxAddRC.Checked = False
                             form.chbxAddLC.Checked = False
-                            RunScript(form, "RR070")
-                            PumpUntil(Function() line.Text.Contains("RR070"))
+                            RunScript(form, "RC", "RR070", "LC")
+                            PumpUntil(Function() line.Text.EndsWith("LC"))
                             Thread.Sleep(200) ' time for anything sent after it to arrive
                         End Sub)
-        Assert.Equal("RR070", line.Text)
+        Assert.Equal("RCRR070LC", line.Text)
     End Sub
 
     <Fact>
