@@ -315,15 +315,15 @@ Public Class SARComm
     ' The script execution loop
     Private Sub BackgroundWorker2_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
 
-        Dim row1 As Integer
+        Dim row As Integer
         Dim col1 As Integer
-        Dim step1 As String = ""
-        Dim row2 As Integer
+        Dim command As String = ""
+        Dim pass As Integer
         Dim loops As Integer
-        Dim scriptline As Integer
+        Dim last_row As Integer
         Dim length As Integer
 
-        Dim scriptstring() As String
+        Dim script_lines() As String
         Dim n As Integer
         Dim jump_flag As Boolean = False
         Dim stop_line As Integer
@@ -332,16 +332,16 @@ Public Class SARComm
             Exit Sub
         End If
 
-        row1 = 0
+        row = 0
         col1 = 0
-        step1 = ""
+        command = ""
         ' This appends to the box itself, so every run adds one more line break to the script.
         tbxScript.Text = tbxScript.Text + ControlChars.NewLine
 
         ' Splitting on CR and LF separately turns each CRLF into an extra empty entry. Empty
         ' entries reach Send_Command, which writes nothing for them.
-        scriptstring = tbxScript.Text.Split(ControlChars.NewLine.ToCharArray())
-        n = scriptstring.Length
+        script_lines = tbxScript.Text.Split(ControlChars.NewLine.ToCharArray())
+        n = script_lines.Length
 
         ' A Stop sets killTimer so that the current wait ends at once; RunWorkerCompleted clears it.
         killTimer = False
@@ -349,76 +349,76 @@ Public Class SARComm
         loops = 1
         ' This pass checks every line, including those below an RN line, before anything is sent.
         ' A syntax error therefore stops the run before RC goes out.
-        For row1 = 0 To (n - 1)
+        For row = 0 To (n - 1)
 
             ' An RN line takes up to three digits as the repeat count: RN010 gives 10 passes, and
             ' RN alone gives 0, so no rows run but RC and LC are still sent. Only the rows above
             ' the RN line are repeated; it and everything below it are never sent. If there are
             ' several RN lines, the last one decides.
-            If Mid(scriptstring(row1), 1, 1) = "R" Or Mid(scriptstring(row1), 1, 1) = "r" Then
-                If Mid(scriptstring(row1), 2, 1) = "N" Or Mid(scriptstring(row1), 2, 1) = "n" Then
+            If Mid(script_lines(row), 1, 1) = "R" Or Mid(script_lines(row), 1, 1) = "r" Then
+                If Mid(script_lines(row), 2, 1) = "N" Or Mid(script_lines(row), 2, 1) = "n" Then
                     'This branch allows for "RNn" type script loop defined
-                    loops = Val(Mid(scriptstring(row1), 3, 3))
+                    loops = Val(Mid(script_lines(row), 3, 3))
                     jump_flag = True
-                    stop_line = row1 - 1
+                    stop_line = row - 1
                 End If
             End If
 
             ' Setting lines must have these exact lengths: RR, PP, PS, SF and SR take 5 characters
             ' (RR055), FL takes 6 (FL0300) and IE takes 4 (IE40). Trailing spaces count toward the
             ' length.
-            If Mid(scriptstring(row1), 1, 1) = "R" Or Mid(scriptstring(row1), 1, 1) = "r" Then
-                If Mid(scriptstring(row1), 2, 1) = "R" Or Mid(scriptstring(row1), 2, 1) = "r" Then
-                    If Not scriptstring(row1).Length = 5 Then
-                        MessageBox.Show("Syntax error: " & scriptstring(row1))
+            If Mid(script_lines(row), 1, 1) = "R" Or Mid(script_lines(row), 1, 1) = "r" Then
+                If Mid(script_lines(row), 2, 1) = "R" Or Mid(script_lines(row), 2, 1) = "r" Then
+                    If Not script_lines(row).Length = 5 Then
+                        MessageBox.Show("Syntax error: " & script_lines(row))
                         Exit Sub
                     End If
                 End If
             End If
-            If Mid(scriptstring(row1), 1, 1) = "F" Or Mid(scriptstring(row1), 1, 1) = "f" Then
-                If Mid(scriptstring(row1), 2, 1) = "L" Or Mid(scriptstring(row1), 2, 1) = "l" Then
-                    If Not scriptstring(row1).Length = 6 Then
-                        MessageBox.Show("Syntax error: " & scriptstring(row1))
+            If Mid(script_lines(row), 1, 1) = "F" Or Mid(script_lines(row), 1, 1) = "f" Then
+                If Mid(script_lines(row), 2, 1) = "L" Or Mid(script_lines(row), 2, 1) = "l" Then
+                    If Not script_lines(row).Length = 6 Then
+                        MessageBox.Show("Syntax error: " & script_lines(row))
                         Exit Sub
                     End If
                 End If
             End If
-            If Mid(scriptstring(row1), 1, 1) = "I" Or Mid(scriptstring(row1), 1, 1) = "i" Then
-                If Mid(scriptstring(row1), 2, 1) = "E" Or Mid(scriptstring(row1), 2, 1) = "e" Then
-                    If Not scriptstring(row1).Length = 4 Then
-                        MessageBox.Show("Syntax error: " & scriptstring(row1))
+            If Mid(script_lines(row), 1, 1) = "I" Or Mid(script_lines(row), 1, 1) = "i" Then
+                If Mid(script_lines(row), 2, 1) = "E" Or Mid(script_lines(row), 2, 1) = "e" Then
+                    If Not script_lines(row).Length = 4 Then
+                        MessageBox.Show("Syntax error: " & script_lines(row))
                         Exit Sub
                     End If
                 End If
             End If
-            If Mid(scriptstring(row1), 1, 1) = "P" Or Mid(scriptstring(row1), 1, 1) = "p" Then
-                If Mid(scriptstring(row1), 2, 1) = "P" Or Mid(scriptstring(row1), 2, 1) = "p" Then
-                    If Not scriptstring(row1).Length = 5 Then
-                        MessageBox.Show("Syntax error: " & scriptstring(row1))
+            If Mid(script_lines(row), 1, 1) = "P" Or Mid(script_lines(row), 1, 1) = "p" Then
+                If Mid(script_lines(row), 2, 1) = "P" Or Mid(script_lines(row), 2, 1) = "p" Then
+                    If Not script_lines(row).Length = 5 Then
+                        MessageBox.Show("Syntax error: " & script_lines(row))
                         Exit Sub
                     End If
                 End If
             End If
-            If Mid(scriptstring(row1), 1, 1) = "P" Or Mid(scriptstring(row1), 1, 1) = "p" Then
-                If Mid(scriptstring(row1), 2, 1) = "S" Or Mid(scriptstring(row1), 2, 1) = "s" Then
-                    If Not scriptstring(row1).Length = 5 Then
-                        MessageBox.Show("Syntax error: " & scriptstring(row1))
+            If Mid(script_lines(row), 1, 1) = "P" Or Mid(script_lines(row), 1, 1) = "p" Then
+                If Mid(script_lines(row), 2, 1) = "S" Or Mid(script_lines(row), 2, 1) = "s" Then
+                    If Not script_lines(row).Length = 5 Then
+                        MessageBox.Show("Syntax error: " & script_lines(row))
                         Exit Sub
                     End If
                 End If
             End If
-            If Mid(scriptstring(row1), 1, 1) = "S" Or Mid(scriptstring(row1), 1, 1) = "s" Then
-                If Mid(scriptstring(row1), 2, 1) = "F" Or Mid(scriptstring(row1), 2, 1) = "f" Then
-                    If Not scriptstring(row1).Length = 5 Then
-                        MessageBox.Show("Syntax error: " & scriptstring(row1))
+            If Mid(script_lines(row), 1, 1) = "S" Or Mid(script_lines(row), 1, 1) = "s" Then
+                If Mid(script_lines(row), 2, 1) = "F" Or Mid(script_lines(row), 2, 1) = "f" Then
+                    If Not script_lines(row).Length = 5 Then
+                        MessageBox.Show("Syntax error: " & script_lines(row))
                         Exit Sub
                     End If
                 End If
             End If
-            If Mid(scriptstring(row1), 1, 1) = "S" Or Mid(scriptstring(row1), 1, 1) = "s" Then
-                If Mid(scriptstring(row1), 2, 1) = "R" Or Mid(scriptstring(row1), 2, 1) = "r" Then
-                    If Not scriptstring(row1).Length = 5 Then
-                        MessageBox.Show("Syntax error: " & scriptstring(row1))
+            If Mid(script_lines(row), 1, 1) = "S" Or Mid(script_lines(row), 1, 1) = "s" Then
+                If Mid(script_lines(row), 2, 1) = "R" Or Mid(script_lines(row), 2, 1) = "r" Then
+                    If Not script_lines(row).Length = 5 Then
+                        MessageBox.Show("Syntax error: " & script_lines(row))
                         Exit Sub
                     End If
                 End If
@@ -426,9 +426,9 @@ Public Class SARComm
         Next
 
         If (jump_flag = True) Then
-            scriptline = stop_line
+            last_row = stop_line
         Else
-            scriptline = n - 1
+            last_row = n - 1
         End If
 
         If chbxAddRC.Checked = True Then
@@ -437,8 +437,8 @@ Public Class SARComm
             Send_Command("RC" & ControlChars.Cr)
         End If
         ' Do it this many times...
-        For row2 = 1 To loops
-            For row1 = 0 To scriptline
+        For pass = 1 To loops
+            For row = 0 To last_row
                 ' Cancellation of background worker before sending next instruction.
                 If BackgroundWorker2.CancellationPending = True Then
                     btnRunScript.Enabled = True
@@ -447,42 +447,42 @@ Public Class SARComm
                     led2.Text = "1"
                     Exit For
                 End If
-                step1 = scriptstring(row1)
-                tbxOutput.Text = step1
+                command = script_lines(row)
+                tbxOutput.Text = command
                 tbxOutput.Refresh()
-                length = Len(step1)
+                length = Len(command)
                 led1.BackColor = Color.Red
                 delay(50)
                 led1.BackColor = System.Windows.Forms.Control.DefaultBackColor
                 ' Lines starting with "/" are comments and are never sent. END, WM and WS are
                 ' matched only in all upper or all lower case, while the syntax check above
                 ' accepts mixed case.
-                If Strings.Left(step1, 1) <> "/" Then
+                If Strings.Left(command, 1) <> "/" Then
                     If length = 2 Then
-                        Send_Command(step1)
+                        Send_Command(command)
                         delay(10)
                     End If
                     ' END leaves DoWork directly, skipping the remaining passes and the closing
                     ' LC. A Stop instead falls through to the LC step.
-                    If Strings.Left(step1, 3) = "END" Or Strings.Left(step1, 3) = "end" Then
+                    If Strings.Left(command, 3) = "END" Or Strings.Left(command, 3) = "end" Then
                         Exit Sub
                     End If
-                    If Strings.Left(step1, 2) = "WM" Or Strings.Left(step1, 2) = "wm" Then
-                        Dim delay2 As Long
+                    If Strings.Left(command, 2) = "WM" Or Strings.Left(command, 2) = "wm" Then
+                        Dim msdelay As Long
                         ' WM reads up to four digits as milliseconds: WM1500 waits 1.5 s, and
                         ' WM15000 reads only 1500.
-                        delay2 = Val(Mid(step1, 3, 4))
-                        delay(delay2)
-                    ElseIf Strings.Left(step1, 2) = "WS" Or Strings.Left(step1, 2) = "ws" Then
+                        msdelay = Val(Mid(command, 3, 4))
+                        delay(msdelay)
+                    ElseIf Strings.Left(command, 2) = "WS" Or Strings.Left(command, 2) = "ws" Then
                         Dim sdelay As Long
                         ' WS reads up to four digits as seconds, so the longest wait is WS9999,
                         ' which is 9,999,000 ms and fits an Integer.
-                        sdelay = Val(Mid(step1, 3, 4))
+                        sdelay = Val(Mid(command, 3, 4))
                         S_delay(sdelay)
                     Else
                         ' Two-character lines went out above.
-                        If step1 IsNot Nothing And length <> 2 Then
-                            Send_Command(step1)
+                        If command IsNot Nothing And length <> 2 Then
+                            Send_Command(command)
                             delay(10)   ' This could probably be removed to improve efficiency. Commands are sent slowly as is.
                         End If
                     End If
@@ -500,7 +500,7 @@ Public Class SARComm
             led2.BackColor = Color.Green
             delay(100)
             led2.BackColor = System.Windows.Forms.Control.DefaultBackColor
-            led2.Text = Val(row2)
+            led2.Text = Val(pass)
             led2.Refresh()
 
         Next
