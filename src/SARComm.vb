@@ -93,7 +93,6 @@ Public Class SARComm
             ' Selects the first port found. With no ports the box stays empty, and every later
             ' port open fails with a message.
             comboPort.SelectedIndex = 0
-            comboPort.GetItemText(0)
         Next
     End Sub
 
@@ -209,7 +208,7 @@ Public Class SARComm
     Private Sub SaveSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveSettingsToolStripMenuItem.Click
         On Error Resume Next
         Dim fp As StreamWriter
-        sFile.FileName = ("Save as...")
+        sFile.FileName = "Save as..."
         sFile.Filter = "(*vcfg) | *.vcfg"
         sFile.CreatePrompt = True
         sFile.OverwritePrompt = True
@@ -275,10 +274,7 @@ Public Class SARComm
             updnSF.Value = SighFreq
             updnSR.Value = SighPct
 
-            Dim truncFileName As String
-
-            truncFileName = Path.GetFileName(dataFile)
-            lblConfigFile.Text = "Configuration file:  " & truncFileName
+            lblConfigFile.Text = "Configuration file:  " & Path.GetFileName(dataFile)
 
         End If
     End Sub
@@ -316,7 +312,6 @@ Public Class SARComm
     Private Sub BackgroundWorker2_DoWork(sender As Object, e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker2.DoWork
 
         Dim row As Integer
-        Dim col1 As Integer
         Dim command As String = ""
         Dim pass As Integer
         Dim loops As Integer
@@ -332,9 +327,6 @@ Public Class SARComm
             Exit Sub
         End If
 
-        row = 0
-        col1 = 0
-        command = ""
         ' This appends to the box itself, so every run adds one more line break to the script.
         tbxScript.Text = tbxScript.Text + ControlChars.NewLine
 
@@ -468,17 +460,13 @@ Public Class SARComm
                         Exit Sub
                     End If
                     If Strings.Left(command, 2) = "WM" Or Strings.Left(command, 2) = "wm" Then
-                        Dim msdelay As Long
                         ' WM reads up to four digits as milliseconds: WM1500 waits 1.5 s, and
                         ' WM15000 reads only 1500.
-                        msdelay = Val(Mid(command, 3, 4))
-                        delay(msdelay)
+                        delay(Val(Mid(command, 3, 4)))
                     ElseIf Strings.Left(command, 2) = "WS" Or Strings.Left(command, 2) = "ws" Then
-                        Dim sdelay As Long
                         ' WS reads up to four digits as seconds, so the longest wait is WS9999,
                         ' which is 9,999,000 ms and fits an Integer.
-                        sdelay = Val(Mid(command, 3, 4))
-                        S_delay(sdelay)
+                        S_delay(Val(Mid(command, 3, 4)))
                     Else
                         ' Two-character lines went out above.
                         If command IsNot Nothing And length <> 2 Then
@@ -500,7 +488,7 @@ Public Class SARComm
             led2.BackColor = Color.Green
             delay(100)
             led2.BackColor = System.Windows.Forms.Control.DefaultBackColor
-            led2.Text = Val(pass)
+            led2.Text = pass
             led2.Refresh()
 
         Next
@@ -572,7 +560,7 @@ Public Class SARComm
         'Script is saved here. Saved as files with extension '.vscr'
         On Error Resume Next
         Dim fp As StreamWriter
-        sFile.FileName = ("Save as...")
+        sFile.FileName = "Save as..."
         sFile.Filter = "(*vscr) | *.vscr"
         sFile.CreatePrompt = True
         sFile.OverwritePrompt = True
@@ -587,9 +575,7 @@ Public Class SARComm
         fp.Write(tbxScript.Text)
         fp.Close()
 
-        Dim truncFileName As String
-        truncFileName = Path.GetFileName(sFile.FileName)
-        lblScriptFile.Text = "Script file:  " & truncFileName
+        lblScriptFile.Text = "Script file:  " & Path.GetFileName(sFile.FileName)
 
     End Sub
 
@@ -618,9 +604,7 @@ Public Class SARComm
                 Loop While line IsNot Nothing
             End Using
             tbxScript.Refresh()
-            Dim truncFileName As String
-            truncFileName = Path.GetFileName(dataFile)
-            lblScriptFile.Text = "Script file:  " & truncFileName
+            lblScriptFile.Text = "Script file:  " & Path.GetFileName(dataFile)
         End If
     End Sub
 
