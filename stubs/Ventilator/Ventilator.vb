@@ -52,7 +52,7 @@ Module Ventilator
         While text.Length < count
             Dim b As Integer = port.ReadByte()
             If b < 0 Then Throw New EndOfStreamException("The serial line was closed.")
-            If b <> 13 Then text.Append(ChrW(b))
+            If b <> AscW(ControlChars.Cr) Then text.Append(ChrW(b))
         End While
         Return text.ToString()
     End Function
